@@ -137,9 +137,8 @@ Public Class Form1
         If Not My.Computer.FileSystem.DirectoryExists(tmpfolder) Then
             My.Computer.FileSystem.CreateDirectory(tmpfolder)
         End If
-        ' Cuts the full path at its first dot. Output names follow the image name only when no
-        ' folder in the path contains a dot, e.g. p1.jpg gives tmpfiles\p1_1.jpg.
-        Dim targetFile = My.Computer.FileSystem.CombinePath(tmpfolder, My.Computer.FileSystem.GetName(orgfile.Split(".")(0)))
+        ' Output names follow the image's file name without its extension, e.g. p1.jpg gives tmpfiles\p1_1.jpg.
+        Dim targetFile = My.Computer.FileSystem.CombinePath(tmpfolder, IO.Path.GetFileNameWithoutExtension(orgfile))
 
         Dim incL As Integer = Convert.ToInt32(NUD_incl.Value)
         Dim lowH As Integer = Convert.ToInt32(NUD_lowVeg.Value) : Dim higH As Integer = Convert.ToInt32(NUD_highVeg.Value)
@@ -150,7 +149,7 @@ Public Class Form1
         Dim arg As String = qt & orgfile & qt & d & incL & d & lowH & d & higH & d & lowV & d & higV
 
         'clip.py orgfile inclination lowH higH lowV higV
-        Dim psi As ProcessStartInfo = New ProcessStartInfo() With {.FileName = createBatchFile("clip.py", arg), .CreateNoWindow = True, .UseShellExecute = False}
+        Dim psi As ProcessStartInfo = New ProcessStartInfo() With {.FileName = "cmd", .Arguments = "/c " & qt & createBatchFile("clip.py", arg) & qt, .CreateNoWindow = True, .UseShellExecute = False}
         Dim p As Process = Process.Start(psi)
         ' Blocks until the script ends, because the result files must exist before they are loaded
         ' below. A missing file makes CreateImage throw.
@@ -210,7 +209,7 @@ Public Class Form1
         ' 255 255 after an upper one. The defaults give 70 0 0 150 255 255 0 0 0 80 255 255.
         Dim arg As String = qt & targetF & qt & d & incL & d & lowH & d & "0 0" & d & higH & d & "255 255" & d & lowV & d & "0 0" & d & higV & d & "255 255" & d & keepFlg
 
-        Dim psi As ProcessStartInfo = New ProcessStartInfo() With {.FileName = createBatchFile("evalVRimage.py", arg), .CreateNoWindow = True, .UseShellExecute = False}
+        Dim psi As ProcessStartInfo = New ProcessStartInfo() With {.FileName = "cmd", .Arguments = "/c " & qt & createBatchFile("evalVRimage.py", arg) & qt, .CreateNoWindow = True, .UseShellExecute = False}
         Dim p As Process = Process.Start(psi)
         p.WaitForExit()
         If chk_keep.Checked = False Then
