@@ -5,7 +5,7 @@
 # an equirectangular 360 degree photo, each tilted by ANGLE (negative looks down), and writes
 # each view with its vegetation image (hue LOWH-HIGHH degrees kept, the rest black) and its soil
 # image (HSV value LOWV-HIGHV kept) to <photo folder>/tmpfiles/<name>_N.jpg, _N_veg.jpg and
-# _N_soil.jpg. evalVRimage.py imports views, inside, masked and clip.
+# _N_soil.jpg. evalVRimage.py imports clip, which does all of this for one photo.
 import os
 import sys
 
