@@ -25,7 +25,8 @@ Public Class Form1
         'OKボタンがクリックされたとき、選択されたファイル名を表示する
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             imgFile = OpenFileDialog1.FileName
-            Dim img As Image = Image.FromFile(imgFile)
+            Dim img As Image = CreateImage(imgFile)
+            If pbx_VR.Image IsNot Nothing Then pbx_VR.Image.Dispose()
             pbx_VR.Image = img
             tbx_image.Text = imgFile
             getExif(imgFile)
@@ -44,12 +45,13 @@ Public Class Form1
     '10進法から60進法への変換
     Private Function dd2dms(DD As Double) As String
         Dim dms As String
+        Dim sign As String = If(DD < 0, "-", "") : DD = Math.Abs(DD)
         ' Int floors, so 35.51 gives deg 35, min Int(30.6) = 30 and sec 0.6 * 60 = "36.00", which
         ' yields "35 30 36.00".
         Dim deg As Integer = Int(DD)
         Dim min As Integer = Int(60 * (DD - deg))
         Dim sec As String = Format((((DD - deg) * 60) - min) * 60, "00.00")
-        dms = deg & " " & min.ToString("00") & " " & sec
+        dms = sign & deg & " " & min.ToString("00") & " " & sec
         Return dms
     End Function
 
@@ -57,42 +59,49 @@ Public Class Form1
     Private Function getPhotoEvent(imgFile As String) As photoEvent
         Dim ph As New photoEvent
 
-        ' Disposed at the end so this file handle is released.
-        Dim img As System.Drawing.Bitmap = New System.Drawing.Bitmap(imgFile)
-        Dim d1, d2, d3 As Double
-        Dim buf As String, tmp1 As String, tmp2 As String
-        For Each pi As System.Drawing.Imaging.PropertyItem In img.PropertyItems
-            Select Case pi.Id
-                Case Is = 2
-                    ' EXIF stores each coordinate as three rationals, degrees, minutes and
-                    ' seconds, each a 4-byte numerator followed by a 4-byte denominator. For
-                    ' example 35/1, 30/1, 3600/100 gives 35 + 30/60 + 36/3600 = 35.51. A zero
-                    ' denominator gives Infinity or NaN here, not an exception.
-                    d1 = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
-                    d2 = CDbl(System.BitConverter.ToInt32(pi.Value, 8)) / CDbl(System.BitConverter.ToInt32(pi.Value, 12))
-                    d3 = CDbl(System.BitConverter.ToInt32(pi.Value, 16)) / CDbl(System.BitConverter.ToInt32(pi.Value, 20))
-                    ph.latitude = d1 + (d2 / 60) + (d3 / 3600)
-                Case Is = 3
-                Case Is = 4
-                    d1 = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
-                    d2 = CDbl(System.BitConverter.ToInt32(pi.Value, 8)) / CDbl(System.BitConverter.ToInt32(pi.Value, 12))
-                    d3 = CDbl(System.BitConverter.ToInt32(pi.Value, 16)) / CDbl(System.BitConverter.ToInt32(pi.Value, 20))
-                    ph.longitude = d1 + (d2 / 60) + (d3 / 3600)
-                Case Is = 5
-                Case Is = 6
-                    ph.elevation = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
-                Case Is = 36867
-                    ' The value is ASCII "YYYY:MM:DD HH:MM:SS" with a trailing NUL, so the NUL is
-                    ' trimmed first. Only the date colons become slashes. A value with no space
-                    ' makes Split(" ")(1) throw.
-                    buf = System.Text.Encoding.ASCII.GetString(pi.Value)
-                    buf = buf.Trim(vbNullChar)
-                    tmp1 = buf.Split(" ")(0)
-                    tmp2 = buf.Split(" ")(1)
-                    ph.timeStamp = Replace(tmp1, ":", "/") & " " & tmp2
-            End Select
-        Next pi
-        img.Dispose()
+        ' Disposed by End Using, also when a tag throws, so this file handle is released.
+        Using img As System.Drawing.Bitmap = New System.Drawing.Bitmap(imgFile)
+            Dim d1, d2, d3 As Double
+            ' The reference tags 1, 3 and 5 (S, W, below sea level) turn the value negative.
+            Dim latSign As Integer = 1, lonSign As Integer = 1, eleSign As Integer = 1
+            Dim buf As String, tmp1 As String, tmp2 As String
+            For Each pi As System.Drawing.Imaging.PropertyItem In img.PropertyItems
+                Select Case pi.Id
+                    Case Is = 1
+                        If Chr(pi.Value(0)) = "S" Then latSign = -1
+                    Case Is = 2
+                        ' EXIF stores each coordinate as three rationals, degrees, minutes and
+                        ' seconds, each a 4-byte numerator followed by a 4-byte denominator. For
+                        ' example 35/1, 30/1, 3600/100 gives 35 + 30/60 + 36/3600 = 35.51. A zero
+                        ' denominator gives Infinity or NaN here, not an exception.
+                        d1 = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
+                        d2 = CDbl(System.BitConverter.ToInt32(pi.Value, 8)) / CDbl(System.BitConverter.ToInt32(pi.Value, 12))
+                        d3 = CDbl(System.BitConverter.ToInt32(pi.Value, 16)) / CDbl(System.BitConverter.ToInt32(pi.Value, 20))
+                        ph.latitude = d1 + (d2 / 60) + (d3 / 3600)
+                    Case Is = 3
+                        If Chr(pi.Value(0)) = "W" Then lonSign = -1
+                    Case Is = 4
+                        d1 = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
+                        d2 = CDbl(System.BitConverter.ToInt32(pi.Value, 8)) / CDbl(System.BitConverter.ToInt32(pi.Value, 12))
+                        d3 = CDbl(System.BitConverter.ToInt32(pi.Value, 16)) / CDbl(System.BitConverter.ToInt32(pi.Value, 20))
+                        ph.longitude = d1 + (d2 / 60) + (d3 / 3600)
+                    Case Is = 5
+                        If pi.Value(0) = 1 Then eleSign = -1
+                    Case Is = 6
+                        ph.elevation = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
+                    Case Is = 36867
+                        ' The value is ASCII "YYYY:MM:DD HH:MM:SS" with a trailing NUL, so the NUL is
+                        ' trimmed first. Only the date colons become slashes. A value with no space
+                        ' makes Split(" ")(1) throw.
+                        buf = System.Text.Encoding.ASCII.GetString(pi.Value)
+                        buf = buf.Trim(vbNullChar)
+                        tmp1 = buf.Split(" ")(0)
+                        tmp2 = buf.Split(" ")(1)
+                        ph.timeStamp = Replace(tmp1, ":", "/") & " " & tmp2
+                End Select
+            Next pi
+            ph.latitude *= latSign : ph.longitude *= lonSign : ph.elevation *= eleSign
+        End Using
         Return ph
     End Function
 
@@ -116,7 +125,8 @@ Public Class Form1
         ' The script name is passed without a folder, so it resolves against this working
         ' directory.
         Dim str1 As String = "Cd " & My.Computer.FileSystem.CombinePath(userprofileName, ".spyder-py3")
-        Dim str2 As String = My.Computer.FileSystem.CombinePath(userprofileName, "anaconda3\Scripts\activate.bat")
+        ' Quoted, so cmd keeps a profile folder name with a space in it as one path.
+        Dim str2 As String = ControlChars.Quote & My.Computer.FileSystem.CombinePath(userprofileName, "anaconda3\Scripts\activate.bat") & ControlChars.Quote
         ' cmd expands %name% inside a batch file, so a literal % in a path must be written as %%.
         Dim str3 As String = pythonFile & " " & Replace(args, "%", "%%")
         sw.WriteLine(str1)
@@ -170,9 +180,12 @@ Public Class Form1
 
     Public Shared Function CreateImage(ByVal filename As String) As Image
         ' Reading through a stream that is then closed releases the file handle, unlike
-        ' Image.FromFile, so the folder can be removed afterwards.
+        ' Image.FromFile, so the folder can be removed afterwards. GDI+ needs the stream for the
+        ' whole life of an image read from it, so a copy is returned and the read image disposed.
         Dim fs As FileStream = New FileStream(filename, FileMode.Open, FileAccess.Read)
-        Dim img As Image = Image.FromStream(fs)
+        Dim src As Image = Image.FromStream(fs)
+        Dim img As Image = New Bitmap(src)
+        src.Dispose()
         fs.Close()
         Return img
     End Function
@@ -212,6 +225,7 @@ Public Class Form1
         Dim psi As ProcessStartInfo = New ProcessStartInfo() With {.FileName = "cmd", .Arguments = "/c " & qt & createBatchFile("evalVRimage.py", arg) & qt, .CreateNoWindow = True, .UseShellExecute = False}
         Dim p As Process = Process.Start(psi)
         p.WaitForExit()
+        My.Computer.FileSystem.DeleteFile(m_batFile)
         If chk_keep.Checked = False Then
             My.Computer.FileSystem.DeleteDirectory(tmpfolder, FileIO.DeleteDirectoryOption.DeleteAllContents)
         End If
@@ -234,10 +248,12 @@ Public Class Form1
 
         ' Scales the click from box size to image size, e.g. a click at 125 in a 250-wide box on a
         ' 1000-wide image maps to 500.
-        Dim relativeY As Integer = img.Height * e.Y / pict.Height
-        Dim relativeX As Integer = img.Width * e.X / pict.Width
+        ' Integer division rounds down, so a click at the right or bottom edge stays inside the image.
+        Dim relativeY As Integer = img.Height * e.Y \ pict.Height
+        Dim relativeX As Integer = img.Width * e.X \ pict.Width
 
         Dim pcolor As Color = img.GetPixel(relativeX, relativeY)
+        img.Dispose()
         Dim Hue As Integer = pcolor.GetHue()
         ' Saturation and brightness come back as 0–1 and are scaled to 0–255 to match the V limit
         ' range. Hue is already 0–360, like the H limits.

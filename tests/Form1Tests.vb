@@ -75,6 +75,10 @@ Public Class Form1Tests
             getExif.Invoke(form, {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "gps.jpg")})
             Assert.Equal({"35.51000000", "35 30 36.00", "139.75250000", "139 45 09.00", "2024/05/06 07:08:09"},
                          {form.tbx_LatDD.Text, form.tbx_LatDMS.Text, form.tbx_LonDD.Text, form.tbx_LonDMS.Text, form.tbx_DateTime.Text})
+            ' The same photo with the references S and W lies south and west.
+            getExif.Invoke(form, {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "gps_sw.jpg")})
+            Assert.Equal({"-35.51000000", "-35 30 36.00", "-139.75250000", "-139 45 09.00"},
+                         {form.tbx_LatDD.Text, form.tbx_LatDMS.Text, form.tbx_LonDD.Text, form.tbx_LonDMS.Text})
             ' A photo without those tags leaves zeros and no date.
             Dim folder As String = NewFolder()
             getExif.Invoke(form, {DrawPhoto(folder, "plain.jpg", True)})
@@ -108,6 +112,16 @@ Public Class Form1Tests
             Assert.True(Share(form.pbx_rear_soil.Image, AddressOf IsBlack) < 0.5)
             Assert.False(Directory.Exists(Path.Combine(folder, "tmpfiles")))
             Assert.False(File.Exists(Path.Combine(folder, "extract.bat")))
+            ' A user profile folder with a space in its name.
+            Dim profile As String = Environment.GetEnvironmentVariable("USERPROFILE")
+            FileIO.FileSystem.CopyDirectory(profile, Path.Combine(folder, "taro yamada"))
+            Environment.SetEnvironmentVariable("USERPROFILE", Path.Combine(folder, "taro yamada"))
+            Try
+                form.cbn_clip.PerformClick()
+            Finally
+                Environment.SetEnvironmentVariable("USERPROFILE", profile)
+            End Try
+            Assert.NotNull(form.pbx_left_soil.Image)
             form.chk_keep.Checked = True
             form.cbn_clip.PerformClick()
             Assert.Equal(12, Directory.GetFiles(Path.Combine(folder, "tmpfiles")).Length)
