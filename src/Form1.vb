@@ -240,7 +240,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub getPixelValuek(sender As Object, e As MouseEventArgs) Handles pbx_fore.MouseClick, pbx_right.MouseClick, pbx_rear.MouseClick, pbx_left.MouseClick
+    Private Sub getPixelValue(sender As Object, e As MouseEventArgs) Handles pbx_fore.MouseClick, pbx_right.MouseClick, pbx_rear.MouseClick, pbx_left.MouseClick
         Dim pict As PictureBox = CType(sender, PictureBox)
         If pict.Image Is Nothing Then Exit Sub
 
