@@ -106,7 +106,7 @@ Public Class Form1
     End Function
 
     Private Function createBatchFile(pythonFile As String, args As String) As String
-        '指定したPthon環境を有効にするために、バッチファイルを生成する
+        '指定したPython環境を有効にするために、バッチファイルを生成する
         Dim userprofileName As String = ""
         For Each entry As DictionaryEntry In Environment.GetEnvironmentVariables()
             If entry.Key = "USERPROFILE" Then
@@ -137,7 +137,7 @@ Public Class Form1
     End Function
 
 
-    '2. Clipping the image to four images
+    'Clipping the image to four images
     Private Sub cbn_clip_Click(sender As Object, e As EventArgs) Handles cbn_clip.Click
         eraseImage()
         Dim orgfile As String = Trim(tbx_image.Text)
