@@ -74,21 +74,21 @@ Public Class Form1
                         ' seconds, each a 4-byte numerator followed by a 4-byte denominator. For
                         ' example 35/1, 30/1, 3600/100 gives 35 + 30/60 + 36/3600 = 35.51. A zero
                         ' denominator gives Infinity or NaN here, not an exception.
-                        d1 = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
-                        d2 = CDbl(System.BitConverter.ToInt32(pi.Value, 8)) / CDbl(System.BitConverter.ToInt32(pi.Value, 12))
-                        d3 = CDbl(System.BitConverter.ToInt32(pi.Value, 16)) / CDbl(System.BitConverter.ToInt32(pi.Value, 20))
+                        d1 = System.BitConverter.ToInt32(pi.Value, 0) / System.BitConverter.ToInt32(pi.Value, 4)
+                        d2 = System.BitConverter.ToInt32(pi.Value, 8) / System.BitConverter.ToInt32(pi.Value, 12)
+                        d3 = System.BitConverter.ToInt32(pi.Value, 16) / System.BitConverter.ToInt32(pi.Value, 20)
                         ph.latitude = d1 + (d2 / 60) + (d3 / 3600)
                     Case Is = 3
                         If Chr(pi.Value(0)) = "W" Then lonSign = -1
                     Case Is = 4
-                        d1 = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
-                        d2 = CDbl(System.BitConverter.ToInt32(pi.Value, 8)) / CDbl(System.BitConverter.ToInt32(pi.Value, 12))
-                        d3 = CDbl(System.BitConverter.ToInt32(pi.Value, 16)) / CDbl(System.BitConverter.ToInt32(pi.Value, 20))
+                        d1 = System.BitConverter.ToInt32(pi.Value, 0) / System.BitConverter.ToInt32(pi.Value, 4)
+                        d2 = System.BitConverter.ToInt32(pi.Value, 8) / System.BitConverter.ToInt32(pi.Value, 12)
+                        d3 = System.BitConverter.ToInt32(pi.Value, 16) / System.BitConverter.ToInt32(pi.Value, 20)
                         ph.longitude = d1 + (d2 / 60) + (d3 / 3600)
                     Case Is = 5
                         If pi.Value(0) = 1 Then eleSign = -1
                     Case Is = 6
-                        ph.elevation = CDbl(System.BitConverter.ToInt32(pi.Value, 0)) / CDbl(System.BitConverter.ToInt32(pi.Value, 4))
+                        ph.elevation = System.BitConverter.ToInt32(pi.Value, 0) / System.BitConverter.ToInt32(pi.Value, 4)
                     Case Is = 36867
                         ' The value is ASCII "YYYY:MM:DD HH:MM:SS" with a trailing NUL, so the NUL is
                         ' trimmed first. Only the date colons become slashes. A value with no space
