@@ -44,15 +44,13 @@ Public Class Form1
 
     '10進法から60進法への変換
     Private Function dd2dms(DD As Double) As String
-        Dim dms As String
         Dim sign As String = If(DD < 0, "-", "") : DD = Math.Abs(DD)
         ' Int floors, so 35.51 gives deg 35, min Int(30.6) = 30 and sec 0.6 * 60 = "36.00", which
         ' yields "35 30 36.00".
         Dim deg As Integer = Int(DD)
         Dim min As Integer = Int(60 * (DD - deg))
         Dim sec As String = Format((((DD - deg) * 60) - min) * 60, "00.00")
-        dms = sign & deg & " " & min.ToString("00") & " " & sec
-        Return dms
+        Return sign & deg & " " & min.ToString("00") & " " & sec
     End Function
 
     '緯度、経度、日時の取得
