@@ -59,10 +59,10 @@ Public Class Form1
 
         ' Disposed by End Using, also when a tag throws, so this file handle is released.
         Using img As System.Drawing.Bitmap = New System.Drawing.Bitmap(imgFile)
-            Dim d1, d2, d3 As Double
+            Dim deg, min, sec As Double
             ' The reference tags 1, 3 and 5 (S, W, below sea level) turn the value negative.
             Dim latSign As Integer = 1, lonSign As Integer = 1, eleSign As Integer = 1
-            Dim buf As String, tmp1 As String, tmp2 As String
+            Dim buf As String, dateText As String, timeText As String
             For Each pi As System.Drawing.Imaging.PropertyItem In img.PropertyItems
                 Select Case pi.Id
                     Case Is = 1
@@ -72,17 +72,17 @@ Public Class Form1
                         ' seconds, each a 4-byte numerator followed by a 4-byte denominator. For
                         ' example 35/1, 30/1, 3600/100 gives 35 + 30/60 + 36/3600 = 35.51. A zero
                         ' denominator gives Infinity or NaN here, not an exception.
-                        d1 = System.BitConverter.ToInt32(pi.Value, 0) / System.BitConverter.ToInt32(pi.Value, 4)
-                        d2 = System.BitConverter.ToInt32(pi.Value, 8) / System.BitConverter.ToInt32(pi.Value, 12)
-                        d3 = System.BitConverter.ToInt32(pi.Value, 16) / System.BitConverter.ToInt32(pi.Value, 20)
-                        ph.latitude = d1 + (d2 / 60) + (d3 / 3600)
+                        deg = System.BitConverter.ToInt32(pi.Value, 0) / System.BitConverter.ToInt32(pi.Value, 4)
+                        min = System.BitConverter.ToInt32(pi.Value, 8) / System.BitConverter.ToInt32(pi.Value, 12)
+                        sec = System.BitConverter.ToInt32(pi.Value, 16) / System.BitConverter.ToInt32(pi.Value, 20)
+                        ph.latitude = deg + (min / 60) + (sec / 3600)
                     Case Is = 3
                         If Chr(pi.Value(0)) = "W" Then lonSign = -1
                     Case Is = 4
-                        d1 = System.BitConverter.ToInt32(pi.Value, 0) / System.BitConverter.ToInt32(pi.Value, 4)
-                        d2 = System.BitConverter.ToInt32(pi.Value, 8) / System.BitConverter.ToInt32(pi.Value, 12)
-                        d3 = System.BitConverter.ToInt32(pi.Value, 16) / System.BitConverter.ToInt32(pi.Value, 20)
-                        ph.longitude = d1 + (d2 / 60) + (d3 / 3600)
+                        deg = System.BitConverter.ToInt32(pi.Value, 0) / System.BitConverter.ToInt32(pi.Value, 4)
+                        min = System.BitConverter.ToInt32(pi.Value, 8) / System.BitConverter.ToInt32(pi.Value, 12)
+                        sec = System.BitConverter.ToInt32(pi.Value, 16) / System.BitConverter.ToInt32(pi.Value, 20)
+                        ph.longitude = deg + (min / 60) + (sec / 3600)
                     Case Is = 5
                         If pi.Value(0) = 1 Then eleSign = -1
                     Case Is = 6
@@ -93,9 +93,9 @@ Public Class Form1
                         ' makes Split(" ")(1) throw.
                         buf = System.Text.Encoding.ASCII.GetString(pi.Value)
                         buf = buf.Trim(vbNullChar)
-                        tmp1 = buf.Split(" ")(0)
-                        tmp2 = buf.Split(" ")(1)
-                        ph.timeStamp = Replace(tmp1, ":", "/") & " " & tmp2
+                        dateText = buf.Split(" ")(0)
+                        timeText = buf.Split(" ")(1)
+                        ph.timeStamp = Replace(dateText, ":", "/") & " " & timeText
                 End Select
             Next pi
             ph.latitude *= latSign : ph.longitude *= lonSign : ph.elevation *= eleSign
@@ -122,14 +122,14 @@ Public Class Form1
 
         ' The script name is passed without a folder, so it resolves against this working
         ' directory.
-        Dim str1 As String = "Cd " & My.Computer.FileSystem.CombinePath(userprofileName, ".spyder-py3")
+        Dim cdCommand As String = "Cd " & My.Computer.FileSystem.CombinePath(userprofileName, ".spyder-py3")
         ' Quoted, so cmd keeps a profile folder name with a space in it as one path.
-        Dim str2 As String = ControlChars.Quote & My.Computer.FileSystem.CombinePath(userprofileName, "anaconda3\Scripts\activate.bat") & ControlChars.Quote
+        Dim activateCommand As String = ControlChars.Quote & My.Computer.FileSystem.CombinePath(userprofileName, "anaconda3\Scripts\activate.bat") & ControlChars.Quote
         ' cmd expands %name% inside a batch file, so a literal % in a path must be written as %%.
-        Dim str3 As String = pythonFile & " " & Replace(args, "%", "%%")
-        sw.WriteLine(str1)
+        Dim scriptCommand As String = pythonFile & " " & Replace(args, "%", "%%")
+        sw.WriteLine(cdCommand)
         ' The && runs the script only if activate.bat succeeds.
-        sw.WriteLine(str2 & " && " & str3)
+        sw.WriteLine(activateCommand & " && " & scriptCommand)
         sw.Close()
         Return m_batFile
     End Function
